@@ -36,6 +36,8 @@ Public Class Form1
             Dim WS As New localhost.FamilyHistory()
             Dim persons As localhost.Person()
             persons = WS.FindPerson(firstNameSearch.Text, lastNameSearch.Text)
+            ' Return to the first record, so the position is not past the end of the new records
+            personBindingSource.MoveFirst()
             ' Bind the returned records to the form
             personBindingSource.DataSource = persons
             ' Set the final outcome
