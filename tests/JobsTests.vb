@@ -1,8 +1,6 @@
-Imports System.Diagnostics
 Imports System.IO
 Imports System.Net.Sockets
 Imports System.Windows.Forms
-Imports FamilyHistoryClient
 Imports Xunit
 
 ' Starts the service stand-in from stubs/FamilyHistoryService on the client's default address.
@@ -12,7 +10,7 @@ Public Class ServiceFixture
     Private ReadOnly service As Process
 
     Public Sub New()
-        ' The tests run from tests/bin/<Configuration>/net48, the stand-in is built beside them.
+        ' The tests run from tests/bin/<Configuration>/net48; the stand-in is built under the same Configuration.
         Dim testFolder As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         Dim standIn = Path.Combine(testFolder.Parent.Parent.Parent.Parent.FullName, "stubs", "FamilyHistoryService", "bin", testFolder.Parent.Name, "net10.0", "FamilyHistoryService.dll")
         service = Process.Start(New ProcessStartInfo("dotnet", """" & standIn & """ --urls http://localhost:1065") With {.UseShellExecute = False})
