@@ -131,12 +131,27 @@ Public Class JobsTests
         Assert.Equal(0, boxesClosed)
     End Sub
 
-    ' Add New sends the fields on screen as a new person, even when they came from a found one.
+    ' Add New sends the fields on screen as a new person, even when they came from a found one; a
+    ' death-date picker left as it opens gives no death date.
     <Fact>
     Public Sub AddNewStoresTheFieldsAsANewPerson()
         Dim last = "Add" & Guid.NewGuid().ToString("N")
         Dim ann = Seed(last, "Ann")
         Using form = OpenForm()
+            form.firstNameTextBox.Text = "Liv"
+            form.lastNameTextBox.Text = last
+            form.addNew.PerformClick()
+            Assert.Null(New localhost.FamilyHistory().FindPerson("Liv", last).Single().DeathDate)
+            ' Liv is found after Ann; passing through her unchecked picker and browsing away and back
+            ' still leaves her without a death date.
+            Search(form, "", last)
+            form.bindingNavigatorMoveNextItem.PerformClick()
+            Assert.False(form.deathDateDateTimePicker.Checked)
+            form.deathDateDateTimePicker.Focus()
+            form.deathLocationTextBox.Focus()
+            form.bindingNavigatorMovePreviousItem.PerformClick()
+            form.bindingNavigatorMoveNextItem.PerformClick()
+            Assert.Equal({"Liv", "False"}, {form.firstNameTextBox.Text, form.deathDateDateTimePicker.Checked.ToString()})
             Search(form, "", last)
             form.firstNameTextBox.Text = "Eve"
             form.birthLocationTextBox.Text = "York"
@@ -164,6 +179,7 @@ Public Class JobsTests
             Assert.Equal({"Update complete", ann.ToString()}, {form.status.Text, form.personId.Text})
             Search(form, "", last)
             Assert.Equal({"Web service found 1 records", ann.ToString(), "Rose", "Leeds"}, {form.status.Text, form.personId.Text, form.middleNameTextBox.Text, form.deathLocationTextBox.Text})
+            Assert.Equal(New Date(1970, 3, 4), form.deathDateDateTimePicker.Value.Date)
         End Using
         Assert.Equal(0, boxesClosed)
     End Sub

@@ -311,10 +311,12 @@ Partial Class Form1
         '
         'deathDateDateTimePicker
         '
-        Me.deathDateDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.personBindingSource, "DeathDate", True))
+        Me.deathDateDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.personBindingSource, "DeathDate", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, Date.Today))
+        Me.deathDateDateTimePicker.Checked = False
         Me.deathDateDateTimePicker.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.deathDateDateTimePicker.Location = New System.Drawing.Point(78, 101)
         Me.deathDateDateTimePicker.Name = "deathDateDateTimePicker"
+        Me.deathDateDateTimePicker.ShowCheckBox = True
         Me.deathDateDateTimePicker.Size = New System.Drawing.Size(95, 20)
         Me.deathDateDateTimePicker.TabIndex = 29
         '

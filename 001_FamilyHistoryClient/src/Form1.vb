@@ -20,6 +20,21 @@ Public Class Form1
         SubmitPerson()
     End Sub
 
+    ' Event handler for a change of the record shown: the death-date picker is checked only for a
+    ' person with a death date
+    Private Sub personBindingSource_CurrentChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles personBindingSource.CurrentChanged
+        deathDateDateTimePicker.Checked = Not String.IsNullOrEmpty(TryCast(personBindingSource.Current, localhost.Person)?.DeathDate)
+    End Sub
+
+    ' Event handler for leaving the death-date picker: its binding has just copied the date it shows
+    ' to the record shown, which keeps no death date while the picker is unchecked
+    Private Sub deathDateDateTimePicker_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deathDateDateTimePicker.Validated
+        Dim person As localhost.Person = TryCast(personBindingSource.Current, localhost.Person)
+        If person IsNot Nothing AndAlso Not deathDateDateTimePicker.Checked Then
+            person.DeathDate = Nothing
+        End If
+    End Sub
+
     ' Helper method that calls the Web service and displays the returned data
     Private Sub SearchPersons()
         ' Let the user know the service has been called
@@ -58,6 +73,8 @@ Public Class Form1
         status.Text = "Calling Web service..."
         ' Refresh the form to render the status message
         Me.Refresh()
+        ' Set default status
+        Dim state As String = "Idle"
 
         Try
             ' Get the person object from the UI
@@ -65,11 +82,13 @@ Public Class Form1
             person.FirstName = firstNameTextBox.Text
             person.MiddleName = middleNameTextBox.Text
             person.LastName = lastNameTextBox.Text
-            ' The pickers always hold a value, so both dates are always sent, as short date
-            ' strings in the current culture.
+            ' The dates are sent as short date strings in the current culture; the death date only
+            ' when its picker is checked, so a living person is stored without one.
             person.BirthDate = birthDateDateTimePicker.Value.ToShortDateString()
             person.BirthLocation = birthLocationTextBox.Text
-            person.DeathDate = deathDateDateTimePicker.Value.ToShortDateString()
+            If deathDateDateTimePicker.Checked Then
+                person.DeathDate = deathDateDateTimePicker.Value.ToShortDateString()
+            End If
             person.DeathLocation = deathLocationTextBox.Text
             If personId.Text <> String.Empty Then
                 person.ID = Convert.ToInt32(personId.Text)
@@ -78,11 +97,13 @@ Public Class Form1
             Dim WS As New localhost.FamilyHistory()
             ' The returned ID is shown here, so a later Update targets the record just added.
             personId.Text = WS.UpdatePerson(person).ToString()
+            ' Set the final outcome
+            state = "Update complete"
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Family History", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' Set the final status since we are done
-            status.Text = "Update complete"
+            status.Text = state
             ' Refresh the form to render the status message
             Me.Refresh()
         End Try
