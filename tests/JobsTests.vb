@@ -103,6 +103,9 @@ Public Class JobsTests
             Seed(last, first)
         Next
         Using form = OpenForm()
+            ' The navigator's own Add new, before any search, shows a blank person without dates.
+            form.bindingNavigatorAddNewItem.PerformClick()
+            Assert.Equal({"of 1", "", "False"}, {form.bindingNavigatorCountItem.Text, form.firstNameTextBox.Text, form.deathDateDateTimePicker.Checked.ToString()})
             Search(form, "", last)
             form.bindingNavigatorMoveNextItem.PerformClick()
             Assert.Equal({"2", "of 3", "Bob"}, {form.bindingNavigatorPositionItem.Text, form.bindingNavigatorCountItem.Text, form.firstNameTextBox.Text})

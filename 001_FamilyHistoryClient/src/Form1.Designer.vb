@@ -202,7 +202,7 @@ Partial Class Form1
         '
         'birthDateDateTimePicker
         '
-        Me.birthDateDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.personBindingSource, "BirthDate", True))
+        Me.birthDateDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.personBindingSource, "BirthDate", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, Date.Today))
         Me.birthDateDateTimePicker.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.birthDateDateTimePicker.Location = New System.Drawing.Point(78, 68)
         Me.birthDateDateTimePicker.Name = "birthDateDateTimePicker"
