@@ -33,9 +33,9 @@ Public Class ServiceFixture
 
 End Class
 
-' Each job of Form1 as a user does it, against the stand-in. Each test keeps to people under a
+' What Form1 does, as a user does it, against the stand-in. Each test keeps to people under a
 ' last name of its own, so that none depends on another's.
-Public Class JobsTests
+Public Class Form1Tests
     Implements IClassFixture(Of ServiceFixture)
 
     Private boxesClosed As Integer
